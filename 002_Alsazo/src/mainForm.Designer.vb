@@ -177,7 +177,6 @@ Partial Class mainform
         Me.volbar.Size = New System.Drawing.Size(117, 41)
         Me.volbar.Style = DevComponents.DotNetBar.eDotNetBarStyle.Metro
         Me.volbar.TabIndex = 6
-        Me.volbar.Value = 50
         '
         'playlistShow
         '
