@@ -1,0 +1,3 @@
+Public Class GNApiIntegration
+
+End Class
