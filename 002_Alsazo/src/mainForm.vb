@@ -80,17 +80,12 @@ Public Class mainform
             Else
 
             End If
-            ' These blocks run after the time check and set Enabled both ways. Their outcome
-            ' therefore decides the final state of items they share with the block above, and
-            ' among them the DisableVideos block runs last for Open and Library.
+            ' These blocks run after the time check and only disable, so an item that the time
+            ' check or any of them turns off stays off.
             If My.Settings.DisableMusic = True Then
                 Me.OpenPlaylistToolStripMenuItem.Enabled = False
                 Me.OpenToolStripMenuItem.Enabled = False
                 Me.LibraryToolStripMenuItem.Enabled = False
-            Else
-                Me.OpenPlaylistToolStripMenuItem.Enabled = True
-                Me.OpenToolStripMenuItem.Enabled = True
-                Me.LibraryToolStripMenuItem.Enabled = True
             End If
             If My.Settings.DisableRadio = True Then
                 Me.OpenStreamToolStripMenuItem.Enabled = False
@@ -100,9 +95,6 @@ Public Class mainform
             If My.Settings.DisableVideos = True Then
                 Me.OpenToolStripMenuItem.Enabled = False
                 Me.LibraryToolStripMenuItem.Enabled = False
-            Else
-                Me.LibraryToolStripMenuItem.Enabled = True
-                Me.OpenToolStripMenuItem.Enabled = True
             End If
         End If
 
