@@ -119,14 +119,25 @@ Friend Module Ui
         Return False
     End Function
 
+    ''' <summary>
+    ''' Opens a file with File > Open and waits until it plays.
+    ''' </summary>
+    Public Sub OpenFile(ByVal player As Alsazo.mainform, ByVal file As String)
+        DialogFile = file
+        Click(player.OpenToolStripMenuItem)
+        WaitFor(Function() player.tit.playState = WMPLib.WMPPlayState.wmppsPlaying)
+    End Sub
+
     Public Sub Pause(ByVal seconds As Double)
         WaitFor(Function() False, seconds)
     End Sub
 
     ''' <summary>
-    ''' Clicks a button or a menu item, hidden ones too, through its own Click event.
+    ''' Clicks a button or a menu item, hidden ones too, through its own Click event; a disabled
+    ''' one does nothing.
     ''' </summary>
     Public Sub Click(ByVal target As Object)
+        If Not target.Enabled Then Return
         target.GetType().GetMethod("OnClick", Hidden).Invoke(target, New Object() {EventArgs.Empty})
     End Sub
 

@@ -1,0 +1,99 @@
+Imports WMPLib
+
+''' <summary>
+''' Playing a file: from the library, with the play and pause controls, repeat, speed and volume.
+''' </summary>
+Public Class PlaybackTests
+
+    <Fact>
+    Public Sub LibraryListsMusicAndPlaysIt()
+        Ui.Run(Sub()
+                   Dim folder = Ui.Scratch()
+                   Ui.Wav(Path.Combine(folder, "song.wav"), 3, "INAM", "Blue Hour", "IART", "The Testers", "IPRD", "First Light")
+                   File.WriteAllText(Path.Combine(folder, "notes.txt"), "not music")
+                   Ui.Wav(Path.Combine(folder, ".hidden.wav"), 1)
+                   Ui.Settings().musicLocation = folder
+                   Dim player = Ui.StartPlayer()
+
+                   Ui.Click(player.LibraryToolStripMenuItem)
+                   Dim library = Alsazo.My.MyProject.Forms.y_library
+                   library.sourceList.SelectedIndex = 0
+                   Assert.True(Ui.WaitFor(Function() Not library.sourceFilesController.Enabled))
+                   Assert.Equal({"song.wav"}, library.files.Items.Cast(Of ListViewItem)().Select(Function(item) item.Text))
+                   library.files.Items(0).Selected = True
+                   Ui.Click(library.playbutton)
+
+                   Assert.Equal(WMPPlayState.wmppsPlaying, player.tit.playState)
+                   Assert.True(Ui.WaitFor(Function() player.songname.Text = "Blue Hour"))
+                   Assert.Equal("The Testers - First Light", player.artistname.Text)
+                   Assert.Equal("Yookoo - Blue Hour", player.Text)
+                   Assert.True(Ui.WaitFor(Function() player.lblDuration.Text = "00:03"))
+                   Assert.True(Ui.WaitFor(Function() player.lblCurrent.Text = "00:01"))
+                   Assert.True(Ui.WaitFor(Function() player.PlayToolStripMenuItem.Text = "Pause"))
+
+                   Ui.Click(player.playpause)
+                   Assert.Equal(WMPPlayState.wmppsPaused, player.tit.playState)
+                   Assert.True(Ui.WaitFor(Function() player.PlayToolStripMenuItem.Text = "Play"))
+                   Ui.Click(player.PlayToolStripMenuItem)
+                   Assert.Equal(WMPPlayState.wmppsPlaying, player.tit.playState)
+                   Assert.True(Ui.WaitFor(Function() player.PlayToolStripMenuItem.Text = "Pause"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RepeatPlaysTheFileTwice()
+        Ui.Run(Sub()
+                   Ui.Settings()
+                   Dim file = Ui.Wav(Path.Combine(Ui.Scratch(), "short.wav"), 1)
+                   Dim player = Ui.StartPlayer()
+                   Dim states As New List(Of WMPPlayState)
+                   AddHandler player.tit.PlayStateChange, Sub(sender, e) states.Add(CType(e.newState, WMPPlayState))
+
+                   Ui.Click(player.RepeatToolStripMenuItem)
+                   Assert.Equal(2, player.tit.settings.playCount)
+                   Assert.True(player.RepeatToolStripMenuItem.Checked)
+                   Ui.OpenFile(player, file)
+                   Assert.True(Ui.WaitFor(Function() states.Contains(WMPPlayState.wmppsStopped), 5))
+                   Assert.Equal({WMPPlayState.wmppsPlaying, WMPPlayState.wmppsMediaEnded, WMPPlayState.wmppsPlaying, WMPPlayState.wmppsMediaEnded, WMPPlayState.wmppsStopped}, states.Take(5).ToArray())
+
+                   Ui.Click(player.RepeatToolStripMenuItem)
+                   Assert.Equal(1, player.tit.settings.playCount)
+                   Assert.False(player.RepeatToolStripMenuItem.Checked)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SpeedSetsTheRateThePositionRunsAt()
+        Ui.Run(Sub()
+                   Ui.Settings()
+                   Dim player = Ui.StartPlayer()
+                   Ui.OpenFile(player, Ui.Wav(Path.Combine(Ui.Scratch(), "long.wav"), 20))
+                   Ui.Click(player.XToolStripMenuItem4)
+                   Assert.Equal(10.0, player.tit.settings.rate)
+                   Dim start = player.tit.Ctlcontrols.currentPosition
+                   Ui.Pause(0.5)
+                   Assert.InRange(player.tit.Ctlcontrols.currentPosition - start, 4.0, 7.0)
+                   Ui.Click(player.XToolStripMenuItem7)
+                   Assert.Equal(0.5, player.tit.settings.rate)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VolumeItemsMoveTheSliderAndThePlayer()
+        Ui.Run(Sub()
+                   Dim settings = Ui.Settings()
+                   Dim player = Ui.StartPlayer()
+                   Ui.Click(player.VolumeUpToolStripMenuItem)
+                   Assert.Equal(55, player.volbar.Value)
+                   Assert.Equal(55, player.tit.settings.volume)
+                   Assert.Equal("55", settings.LastVolume)
+                   Ui.Click(player.VolumeDownToolStripMenuItem)
+                   Ui.Click(player.VolumeDownToolStripMenuItem)
+                   Assert.Equal(45, player.tit.settings.volume)
+                   Ui.Click(player.Volume50ToolStripMenuItem)
+                   Assert.Equal(50, player.volbar.Value)
+                   Assert.Equal("50", settings.LastVolume)
+               End Sub)
+    End Sub
+
+End Class
