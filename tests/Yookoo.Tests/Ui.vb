@@ -91,6 +91,7 @@ Friend Module Ui
     Public Function Settings() As Alsazo.My.MySettings
         Dim mySettings = Alsazo.My.MySettings.Default
         mySettings.Reset()
+        mySettings.Reload()
         mySettings.autoUpdateFind = False
         mySettings.TimeIncursions = False
         Return mySettings
