@@ -1,0 +1,49 @@
+''' <summary>
+''' The update check and the track information, against the web stand-in that test.sh starts as
+''' the proxy.
+''' </summary>
+Public Class WebTests
+
+    <Fact>
+    Public Sub UpdateCheckFindsThisVersionCurrent()
+        Ui.Run(Sub()
+                   Ui.Settings().autoUpdateFind = True
+                   Dim logged = If(File.Exists("C:\QualavoLogs\Y6Log.log"), File.ReadAllLines("C:\QualavoLogs\Y6Log.log").Length, 0)
+                   Dim player = Ui.StartPlayer()
+                   Assert.Empty(Ui.Messages)
+                   Assert.StartsWith("<NOTICE> Update checker ran. No update was found. @ ", File.ReadAllLines("C:\QualavoLogs\Y6Log.log").Skip(logged).Single())
+
+                   Ui.Click(player.CheckForUpdatesToolStripMenuItem)
+                   Assert.Equal({"There is no update available."}, Ui.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TrackInfoShowsTheTagsAndTheCover()
+        Ui.Run(Sub()
+                   Ui.Settings()
+                   Dim folder = Ui.Scratch()
+                   Dim player = Ui.StartPlayer()
+                   Ui.OpenFile(player, Ui.Wav(Path.Combine(folder, "opening.wav"), 65, "INAM", "Opening", "IART", "CyraTor", "IPRD", "Yookoo Sessions", "ICOP", "2026 CyraTor"))
+                   Assert.True(Ui.WaitFor(Function() player.GetInfoToolStripMenuItem.Enabled))
+                   Ui.Click(player.GetInfoToolStripMenuItem)
+                   Dim info = Alsazo.My.MyProject.Forms.CurrentTrackInfo
+                   Assert.True(info.Visible)
+                   Assert.Equal("Opening", info.trackName.Text)
+                   Assert.Equal("01:05", info.duration.Text)
+                   Assert.Equal("Yookoo Sessions", info.albumName1.Text)
+                   Assert.Equal("CyraTor", info.artistName1.Text)
+                   Assert.Equal("CyraTor", info.author.Text)
+                   Assert.Equal("2026 CyraTor", info.cright.Text)
+                   Assert.NotNull(info.albumart.Image)
+                   Assert.Empty(Ui.Messages)
+                   info.Close()
+
+                   Ui.OpenFile(player, Ui.Wav(Path.Combine(folder, "other.wav"), 1, "IART", "Nobody", "IPRD", "Unknown"))
+                   Ui.Click(player.GetArtworkToolStripMenuItem)
+                   Assert.Single(Ui.Messages)
+                   Assert.StartsWith("Album artwork could not be downloaded", Ui.Messages(0))
+               End Sub)
+    End Sub
+
+End Class
