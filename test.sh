@@ -29,7 +29,7 @@ trap 'kill $server; rm -rf "$scratch"' EXIT
 cd "$scratch"
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 http_proxy=http://127.0.0.1:$port xvfb-run -a faketime -f '@2026-01-01 12:00:00' \
-    mono "$runner" "$root/tests/Yookoo.Tests/bin/Debug/net48/Yookoo.Tests.dll" -parallel none -xml results.xml || true
+    mono "$runner" "$root/tests/Yookoo.Tests/bin/Debug/net48/Yookoo.Tests.dll" -noshadow -parallel none -xml results.xml || true
 
 python3 - results.xml <<'PY'
 import sys, xml.etree.ElementTree as ET

@@ -386,11 +386,13 @@ Public Class AeroForm
 
         ''' <summary>
         ''' An empty CreateParams gives an invisible top-level window with no parent, which is what
-        ''' lets it receive messages sent to all top-level windows.
+        ''' lets it receive messages sent to all top-level windows. Its caption is set empty, as some
+        ''' window systems refuse a window with no caption at all.
         ''' </summary>
         Public Sub New()
             MyBase.New()
             Dim cp As New CreateParams()
+            cp.Caption = ""
             Me.CreateHandle(cp)
         End Sub
 
