@@ -37,6 +37,13 @@ Public Class PlaybackTests
                    Ui.Click(player.PlayToolStripMenuItem)
                    Assert.Equal(WMPPlayState.wmppsPlaying, player.tit.playState)
                    Assert.True(Ui.WaitFor(Function() player.PlayToolStripMenuItem.Text = "Pause"))
+
+                   library.Close()
+                   Assert.Equal(WMPPlayState.wmppsStopped, player.tit.playState)
+                   Assert.Equal("00:00", player.lblDuration.Text)
+                   Assert.Equal("00:00", player.lblCurrent.Text)
+                   Ui.Pause(0.3)
+                   Assert.Equal("00:00", player.lblCurrent.Text)
                End Sub)
     End Sub
 
