@@ -78,8 +78,9 @@ Public Class PlaybackTests
                    Ui.Click(player.XToolStripMenuItem4)
                    Assert.Equal(10.0, player.tit.settings.rate)
                    Dim start = player.tit.Ctlcontrols.currentPosition
+                   Dim clock = Stopwatch.StartNew()
                    Ui.Pause(0.5)
-                   Assert.InRange(player.tit.Ctlcontrols.currentPosition - start, 4.0, 7.0)
+                   Assert.InRange((player.tit.Ctlcontrols.currentPosition - start) / clock.Elapsed.TotalSeconds, 9.0, 11.0)
                    Ui.Click(player.XToolStripMenuItem7)
                    Assert.Equal(0.5, player.tit.settings.rate)
                End Sub)

@@ -50,8 +50,10 @@ Public Class ViewTests
                    Assert.InRange(separate.Ctlcontrols.currentPosition - player.tit.Ctlcontrols.currentPosition, 0.0, 0.3)
 
                    Ui.Pause(1)
+                   Dim handedBack = separate.Ctlcontrols.currentPosition
+                   Assert.True(handedBack > 1.9)
                    Alsazo.My.MyProject.Forms.NewPlaySpace.Close()
-                   Assert.InRange(player.tit.Ctlcontrols.currentPosition, 1.9, 2.6)
+                   Assert.InRange(player.tit.Ctlcontrols.currentPosition - handedBack, 0.0, 0.1)
                End Sub)
     End Sub
 
