@@ -88,7 +88,7 @@ Namespace AxWMPLib
             Set(ByVal value As String)
                 mediaUrl = If(value, "")
                 [Error].Items.Clear()
-                mediaPosition = 0
+                Position = 0
                 playsDone = 0
                 opened = False
                 media = New WMPMedia("")
