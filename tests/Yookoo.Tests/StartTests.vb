@@ -26,4 +26,20 @@ Public Class StartTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SettingsKeepTheirDefaultsAndChangesAcrossASave()
+        Dim settings = Alsazo.My.MySettings.Default
+        ' Mono keeps the tests' settings in a folder named after the test assembly.
+        For Each saved In Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories)
+            If Path.GetFileName(Path.GetDirectoryName(saved)).StartsWith("Yookoo.Tests_") Then File.Delete(saved)
+        Next
+        settings.Reload()
+        settings.LastVolume = "35"
+        settings.Save()
+        settings.Reload()
+        Assert.Equal("35", settings.LastVolume)
+        Assert.Equal("C:\", settings.musicLocation)
+        Assert.Equal("My Library", settings.LibName)
+    End Sub
+
 End Class
