@@ -752,11 +752,11 @@ Public Class mainform
             t_playlist.playlist_1.Items.Remove("")
 
             Dim FileList As New List(Of String)(ypf)
+            FileList.Remove("")
 
-            ' This list is built from the unfiltered split, so a trailing ';' adds one empty name
-            ' here. Indices still match playlist_1 because that extra entry comes last. A path
-            ' with no "\" is kept whole, since LastIndexOf returns -1 and the substring then
-            ' starts at 0.
+            ' The first "" piece is taken out here as it is from playlist_1, so the names keep the
+            ' indices of their paths when more entries are appended. A path with no "\" is kept
+            ' whole, since LastIndexOf returns -1 and the substring then starts at 0.
             For Each file In FileList
                 t_playlist.songnamelist.Items.Add(file.Substring(file.LastIndexOf("\") + 1))
             Next

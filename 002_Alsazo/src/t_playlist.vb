@@ -5,10 +5,7 @@
 Public Class t_playlist
 
     Private Sub songnamelist_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles songnamelist.SelectedIndexChanged
-        ' A playlist file ending in ';' leaves one last name with no path beside it.
-        If songnamelist.SelectedIndex < playlist_1.Items.Count Then
-            playlist_1.SelectedIndex = songnamelist.SelectedIndex
-        End If
+        playlist_1.SelectedIndex = songnamelist.SelectedIndex
     End Sub
 
     ''' <summary>

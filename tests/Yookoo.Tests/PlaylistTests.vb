@@ -21,7 +21,7 @@ Public Class PlaylistTests
                    Ui.Click(player.OpenPlaylistToolStripMenuItem)
                    Assert.True(playlist.Visible)
                    Assert.Equal(entries, playlist.playlist_1.Items.Cast(Of String)().ToArray())
-                   Assert.Equal({"one.wav", "two.wav", "three.wav", ""}, playlist.songnamelist.Items.Cast(Of String)().ToArray())
+                   Assert.Equal({"one.wav", "two.wav", "three.wav"}, playlist.songnamelist.Items.Cast(Of String)().ToArray())
                    Assert.True(Ui.WaitFor(Function() player.NextToolStripMenuItem.Enabled AndAlso player.PreviousToolStripMenuItem.Enabled))
 
                    playlist.songnamelist.SelectedIndex = 0
@@ -42,6 +42,28 @@ Public Class PlaylistTests
 
                    Ui.Click(player.ShuffleToolStripMenuItem)
                    Assert.Contains(player.tit.URL, entries)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AppendedEntriesKeepTheirNames()
+        Ui.Run(Sub()
+                   Ui.Settings()
+                   Dim folder = Ui.Scratch()
+                   Dim player = Ui.StartPlayer()
+                   Dim playlist = Alsazo.My.MyProject.Forms.t_playlist
+                   For Each names In {({"first", "second"}), ({"third"})}
+                       Ui.DialogFile = Path.Combine(folder, names(0) + ".yookoo")
+                       File.WriteAllText(Ui.DialogFile, String.Join("", names.Select(Function(name) folder + "\" + Path.GetFileName(Ui.Wav(Path.Combine(folder, name + ".wav"), 1, "INAM", name)) + ";")))
+                       Ui.Click(player.OpenPlaylistToolStripMenuItem)
+                   Next
+
+                   Assert.Equal({"first.wav", "second.wav", "third.wav"}, playlist.songnamelist.Items.Cast(Of String)().ToArray())
+                   For index = 0 To 2
+                       playlist.songnamelist.SelectedIndex = index
+                       Click(playlist.songnamelist, "OnDoubleClick")
+                       Assert.Equal(folder + "\" + playlist.songnamelist.SelectedItem, player.tit.URL)
+                   Next
                End Sub)
     End Sub
 
