@@ -30,7 +30,7 @@ Partial Class HelperWindow
         '
         Me.helpText.BackColor = System.Drawing.Color.White
         Me.helpText.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.helpText.Lines = New String() {"File: Library, Open, Open Playlist, Get Info and Exit.", "View: Playback in a separate window or in full screen, Full Screen and Mini Mode.", "Controls: Play, Next, Previous, Fast Forward, Rewind, Volume, Speed, Shuffle and Repeat.", "Advanced: Open Stream, Get Artwork, Get Track Details, Get Artist Details and Preferences.", "Help: Check for Updates, Provide Feedback and About Yookoo Player.", "The buttons on the main window play or pause, rewind, fast forward and show the playlist."}
+        Me.helpText.Lines = New String() {"File: Library, Open, Open Playlist, Get Info and Exit.", "View: Playback in a separate window or in full screen, Full Screen and Mini Mode.", "Controls: Play, Next, Previous, Fast Forward, Rewind, Volume, Speed, Shuffle and Repeat.", "Tools: Open Stream, Get Artwork, Get Track Details, Get Artist Details and Preferences.", "Help: Check for Updates, Provide Feedback and About Yookoo Player.", "The buttons on the main window play or pause, rewind, fast forward and show the playlist."}
         Me.helpText.Location = New System.Drawing.Point(0, 0)
         Me.helpText.Multiline = True
         Me.helpText.Name = "helpText"

@@ -63,6 +63,7 @@ Partial Class YookooSharing
         '
         'ShareAttributes
         '
+        Me.ShareAttributes.AcceptsReturn = True
         Me.ShareAttributes.Location = New System.Drawing.Point(12, 86)
         Me.ShareAttributes.Multiline = True
         Me.ShareAttributes.Name = "ShareAttributes"

@@ -69,7 +69,7 @@ Namespace WMPLib
     ''' </summary>
     Public Class WMPMedia
         ' RIFF INFO tags and the attribute names the player gives them.
-        Private Shared ReadOnly TagNames As String(,) = {{"INAM", "Title"}, {"IART", "Artist"}, {"IART", "Author"}, {"IPRD", "Album"}, {"ICOP", "Copyright"}, {"IGNR", "WM/Genre"}, {"ICMT", "Description"}}
+        Private Shared ReadOnly TagNames As String(,) = {{"INAM", "Title"}, {"IART", "Artist"}, {"IART", "Author"}, {"IPRD", "Album"}, {"ICOP", "Copyright"}, {"IGNR", "WM/Genre"}, {"ICMT", "Description"}, {"IRTD", "WM/ProviderRating"}}
 
         Private ReadOnly attributes As New Dictionary(Of String, String)
 

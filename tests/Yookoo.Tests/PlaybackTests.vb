@@ -48,6 +48,18 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
+    Public Sub RatingShowsTheRatingTag()
+        Ui.Run(Sub()
+                   Ui.Settings()
+                   Dim player = Ui.StartPlayer()
+                   Ui.OpenFile(player, Ui.Wav(Path.Combine(Ui.Scratch(), "rated.wav"), 1, "IRTD", "4"))
+                   Assert.True(Ui.WaitFor(Function() player.RatingToolStripMenuItem.Enabled))
+                   Ui.Click(player.RatingToolStripMenuItem)
+                   Assert.Equal({"This track is rated as: 4."}, Ui.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RepeatPlaysTheFileTwice()
         Ui.Run(Sub()
                    Ui.Settings()
