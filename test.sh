@@ -25,10 +25,10 @@ scratch=$(mktemp -d)
 trap 'kill $server; rm -rf "$scratch"' EXIT
 
 # The log lands in the current folder, so the tests run from a scratch one. The clock is fixed
-# outside the hours that the parental limits restrict.
+# inside the hours that the parental limits restrict, which only their test turns on.
 cd "$scratch"
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
-http_proxy=http://127.0.0.1:$port xvfb-run -a faketime -f '@2026-01-01 12:00:00' \
+http_proxy=http://127.0.0.1:$port xvfb-run -a faketime -f '@2026-01-01 06:30:00' \
     mono "$runner" "$root/tests/Yookoo.Tests/bin/Debug/net48/Yookoo.Tests.dll" -noshadow -parallel none -xml results.xml || true
 
 python3 - results.xml <<'PY'

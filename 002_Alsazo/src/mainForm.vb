@@ -64,11 +64,11 @@ Public Class mainform
             Dim startTime As String = "00:01"
             Dim endTime As String = "07:00"
 
-            currentTime = TimeOfDay.ToShortTimeString
+            currentTime = TimeOfDay.ToString("HH:mm", Globalization.CultureInfo.InvariantCulture)
 
-            ' These are string comparisons, so they follow clock order only when the short time
-            ' format is zero-padded 24-hour. For example "06:30" falls inside the window, while
-            ' "00:00" sorts before "00:01" and falls outside it.
+            ' These are string comparisons; the time is written zero-padded 24-hour whatever the
+            ' system's own format, so they follow clock order. For example "06:30" falls inside
+            ' the window, while "00:00" sorts before "00:01" and falls outside it.
             If currentTime >= startTime And currentTime <= endTime Then
                 MsgBox("Due to time incursions in place on this computer, music and video playback has been disabled and the maximum volume has been limited to 50. Playback will return to normal at 7AM.", MsgBoxStyle.Information, "Yookoo")
                 LogManager.LogClient(2, "Yookoo parental controls in-place. Time restrictions applied. A user attempted to use Yookoo Player in restricted hours.")
@@ -403,11 +403,11 @@ Public Class mainform
     End Sub
 
     Private Sub VolumeUpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeUpToolStripMenuItem.Click
-        Me.volbar.Value += 5
+        Me.volbar.Value = Math.Min(Me.volbar.Value + 5, Me.volbar.Maximum)
     End Sub
 
     Private Sub VolumeDownToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeDownToolStripMenuItem.Click
-        Me.volbar.Value -= 5
+        Me.volbar.Value = Math.Max(Me.volbar.Value - 5, Me.volbar.Minimum)
     End Sub
 
     Private Sub XToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XToolStripMenuItem7.Click
@@ -704,8 +704,9 @@ Public Class mainform
     Private Sub ShuffleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShuffleToolStripMenuItem.Click
         Dim val As Integer
         Dim randomizer As New Random()
-        ' The upper bound is exclusive, giving 0 to Count - 1. With an empty playlist it returns
-        ' 0, Items(0) throws, and this handler has no Catch.
+        ' The upper bound is exclusive, giving 0 to Count - 1. An empty playlist has nothing to
+        ' play.
+        If t_playlist.playlist_1.Items.Count = 0 Then Exit Sub
         val = randomizer.Next(0, t_playlist.playlist_1.Items.Count)
         Me.tit.URL = t_playlist.playlist_1.Items(val).ToString
         Me.tit_media_ticker.Enabled = True

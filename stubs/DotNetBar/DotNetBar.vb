@@ -84,8 +84,7 @@ End Namespace
 Namespace DevComponents.DotNetBar.Controls
 
     ''' <summary>
-    ''' A 0 to 100 slider. A value set past either end stays at that end, as the volume menu items
-    ''' step it by 5 without a check.
+    ''' A 0 to 100 slider. As on a track bar, a value outside its range is refused.
     ''' </summary>
     Public Class Slider
         Inherits TrackBar
@@ -94,15 +93,6 @@ Namespace DevComponents.DotNetBar.Controls
             Me.Maximum = 100
             Me.TickStyle = TickStyle.None
         End Sub
-
-        Public Shadows Property Value As Integer
-            Get
-                Return MyBase.Value
-            End Get
-            Set(ByVal value As Integer)
-                MyBase.Value = Math.Max(Minimum, Math.Min(Maximum, value))
-            End Set
-        End Property
 
         Public ReadOnly Property BackgroundStyle As New ElementStyle
         Public Property FocusCuesEnabled As Boolean

@@ -113,6 +113,14 @@ Public Class PlaybackTests
                    Ui.Click(player.Volume50ToolStripMenuItem)
                    Assert.Equal(50, player.volbar.Value)
                    Assert.Equal("50", settings.LastVolume)
+
+                   ' A step past either end stops at that end.
+                   player.volbar.Value = 98
+                   Ui.Click(player.VolumeUpToolStripMenuItem)
+                   Assert.Equal(100, player.tit.settings.volume)
+                   player.volbar.Value = 3
+                   Ui.Click(player.VolumeDownToolStripMenuItem)
+                   Assert.Equal(0, player.tit.settings.volume)
                End Sub)
     End Sub
 

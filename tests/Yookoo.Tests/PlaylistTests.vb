@@ -16,6 +16,9 @@ Public Class PlaylistTests
                    File.WriteAllText(playlistFile, String.Join(";", entries) + ";")
                    Dim player = Ui.StartPlayer()
                    Dim playlist = Alsazo.My.MyProject.Forms.t_playlist
+                   ' Shuffle on the empty playlist plays nothing.
+                   Ui.Click(player.ShuffleToolStripMenuItem)
+                   Assert.Equal("", player.tit.URL)
 
                    Ui.DialogFile = playlistFile
                    Ui.Click(player.OpenPlaylistToolStripMenuItem)

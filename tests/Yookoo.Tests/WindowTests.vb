@@ -33,16 +33,27 @@ Public Class WindowTests
     <Fact>
     Public Sub ParentalSettingsDisableTheMenusAtStart()
         Ui.Run(Sub()
-                   Dim settings = Ui.Settings()
-                   settings.TimeIncursions = True
-                   settings.DisableMusic = True
-                   settings.DisableRadio = True
-                   Dim player = Ui.StartPlayer()
-                   Assert.False(player.OpenToolStripMenuItem.Enabled)
-                   Assert.False(player.OpenPlaylistToolStripMenuItem.Enabled)
-                   Assert.False(player.LibraryToolStripMenuItem.Enabled)
-                   Assert.False(player.OpenStreamToolStripMenuItem.Enabled)
-                   Assert.Empty(Ui.Messages)
+                   ' test.sh sets the clock to 06:30, inside the restricted hours; a 12-hour short
+                   ' time format writes it "6:30 AM".
+                   Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                   Try
+                       Dim settings = Ui.Settings()
+                       settings.TimeIncursions = True
+                       settings.DisableMusic = True
+                       settings.DisableRadio = True
+                       Dim player = Ui.StartPlayer()
+                       Assert.False(player.OpenToolStripMenuItem.Enabled)
+                       Assert.False(player.OpenPlaylistToolStripMenuItem.Enabled)
+                       Assert.False(player.LibraryToolStripMenuItem.Enabled)
+                       Assert.False(player.OpenStreamToolStripMenuItem.Enabled)
+                       Assert.False(player.playlistShow.Enabled)
+                       Assert.Equal(50, player.volbar.Maximum)
+                       Assert.Single(Ui.Messages)
+                       Assert.StartsWith("Due to time incursions", Ui.Messages(0))
+                   Finally
+                       Threading.Thread.CurrentThread.CurrentCulture = culture
+                   End Try
                End Sub)
     End Sub
 
