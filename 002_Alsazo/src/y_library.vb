@@ -32,7 +32,7 @@ Public Class y_library
 
         ' Lists the user's My Music folder, not the configured musicLocation, and only three
         ' extensions.
-        For Each s In Directory.GetFiles(My.Computer.FileSystem.SpecialDirectories.MyMusic, "*.*", SearchOption.AllDirectories).Where(Function(fileName) fileName.EndsWith(".mp3") OrElse fileName.EndsWith(".wav") OrElse fileName.EndsWith(".wma"))
+        For Each s In Directory.GetFiles(My.Computer.FileSystem.SpecialDirectories.MyMusic, "*.*", SearchOption.AllDirectories).Where(Function(fileName) fileName.ToLower.EndsWith(".mp3") OrElse fileName.ToLower.EndsWith(".wav") OrElse fileName.ToLower.EndsWith(".wma"))
             aFileInfo = New System.IO.FileInfo(s)
             If (aFileInfo.Attributes And (FileAttributes.System Or FileAttributes.Hidden)) = 0 Then
                 row(0) = aFileInfo.Name
@@ -92,7 +92,8 @@ Public Class y_library
    
     ''' <summary>
     ''' Runs one listing per enable, chosen by sourceList index in the designer's item order (0
-    ''' Music, 1 Video, 2 Photos), and disables itself once a listing completes. With no source
+    ''' Music, 1 Video, 2 Photos), and disables itself as a listing starts, so that a message box
+    ''' shown during the listing or for its error lets no further tick list again. With no source
     ''' chosen (index -1) it stays enabled and keeps ticking without listing anything.
     ''' </summary>
     Private Sub sourceFilesController_Tick(sender As Object, e As EventArgs) Handles sourceFilesController.Tick
@@ -107,12 +108,13 @@ Public Class y_library
                 Dim aFileInfo As System.IO.FileInfo
 
 
+                sourceFilesController.Enabled = False
                 files.BeginUpdate()
 
                 files.Items.Clear()
-                ' EndsWith is case-sensitive, so a file named "SONG.MP3" does not match ".mp3" and
-                ' is left out.
-                For Each s In Directory.GetFiles(My.Settings.musicLocation, "*.*", SearchOption.AllDirectories).Where(Function(fileName) fileName.EndsWith(".mp3") OrElse fileName.EndsWith(".wav") OrElse fileName.EndsWith(".wma") OrElse fileName.EndsWith(".au") OrElse fileName.EndsWith(".snd") OrElse fileName.EndsWith(".mp2") OrElse fileName.EndsWith(".m3u") OrElse fileName.EndsWith(".aif") OrElse fileName.EndsWith(".aiff") OrElse fileName.EndsWith(".aifc"))
+                ' The name is lower-cased before the match, so a file named "SONG.MP3" matches
+                ' ".mp3" too.
+                For Each s In Directory.GetFiles(My.Settings.musicLocation, "*.*", SearchOption.AllDirectories).Where(Function(fileName) fileName.ToLower.EndsWith(".mp3") OrElse fileName.ToLower.EndsWith(".wav") OrElse fileName.ToLower.EndsWith(".wma") OrElse fileName.ToLower.EndsWith(".au") OrElse fileName.ToLower.EndsWith(".snd") OrElse fileName.ToLower.EndsWith(".mp2") OrElse fileName.ToLower.EndsWith(".m3u") OrElse fileName.ToLower.EndsWith(".aif") OrElse fileName.ToLower.EndsWith(".aiff") OrElse fileName.ToLower.EndsWith(".aifc"))
 
 
                     ' Paths longer than 260 characters are reported in a message box and skipped,
@@ -138,7 +140,6 @@ Public Class y_library
                 files.Focus()
                 files.EndUpdate()
                 files.Text = files.Items.Count.ToString
-                sourceFilesController.Enabled = False
 
             ElseIf sourceList.SelectedIndex = 1 Then
                 'list video files
@@ -147,13 +148,14 @@ Public Class y_library
                 Dim row(2) As String
                 Dim aFileInfo As System.IO.FileInfo
 
+                sourceFilesController.Enabled = False
                 files.BeginUpdate()
                 files.Items.Clear()
 
-                For Each s In Directory.GetFiles(My.Settings.videoLocation, "*.*", SearchOption.AllDirectories).Where(Function(fileName) fileName.EndsWith(".mp4") OrElse fileName.EndsWith(".wmv") OrElse fileName.EndsWith(".wm") OrElse fileName.EndsWith(".mpeg") OrElse fileName.EndsWith(".mpg") OrElse fileName.EndsWith(".m1v") OrElse fileName.EndsWith(".ivf") OrElse fileName.EndsWith(".avi"))
+                For Each s In Directory.GetFiles(My.Settings.videoLocation, "*.*", SearchOption.AllDirectories).Where(Function(fileName) fileName.ToLower.EndsWith(".mp4") OrElse fileName.ToLower.EndsWith(".wmv") OrElse fileName.ToLower.EndsWith(".wm") OrElse fileName.ToLower.EndsWith(".mpeg") OrElse fileName.ToLower.EndsWith(".mpg") OrElse fileName.ToLower.EndsWith(".m1v") OrElse fileName.ToLower.EndsWith(".ivf") OrElse fileName.ToLower.EndsWith(".avi"))
                     If s.Length > 260 Then
                         MsgBox("Error. Yookoo can not get files with a path longer than 260 characters. Making the path shorter may solve this issue. The current path length is " + s.Length.ToString + ".", MsgBoxStyle.Critical, "Yookoo")
-                        Exit Sub
+                        Continue For
                     End If
 
                     aFileInfo = New System.IO.FileInfo(s)
@@ -167,7 +169,6 @@ Public Class y_library
                 files.Focus()
                 files.EndUpdate()
                 files.Text = files.Items.Count.ToString
-                sourceFilesController.Enabled = False
 
             ElseIf sourceList.SelectedIndex = 5 Then
                 'internet files
@@ -178,10 +179,11 @@ Public Class y_library
                 Dim row(2) As String
                 Dim aFileInfo As System.IO.FileInfo
 
+                sourceFilesController.Enabled = False
                 files.BeginUpdate()
                 files.Items.Clear()
 
-                For Each s In Directory.GetFiles(My.Settings.imageLocation, "*.*", SearchOption.AllDirectories).Where(Function(fileName) fileName.EndsWith(".png") OrElse fileName.EndsWith(".jpg") OrElse fileName.EndsWith(".jpeg") OrElse fileName.EndsWith(".tiff") OrElse fileName.EndsWith(".tif") OrElse fileName.EndsWith(".bmp"))
+                For Each s In Directory.GetFiles(My.Settings.imageLocation, "*.*", SearchOption.AllDirectories).Where(Function(fileName) fileName.ToLower.EndsWith(".png") OrElse fileName.ToLower.EndsWith(".jpg") OrElse fileName.ToLower.EndsWith(".jpeg") OrElse fileName.ToLower.EndsWith(".tiff") OrElse fileName.ToLower.EndsWith(".tif") OrElse fileName.ToLower.EndsWith(".bmp"))
                     If s.Length > 260 Then
                         MsgBox("Error. Yookoo can not get files with a path longer than 260 characters. Making the path shorter may solve this issue. The current path length is " + s.Length.ToString + ".", MsgBoxStyle.Critical, "Yookoo")
                     Else
@@ -196,11 +198,11 @@ Public Class y_library
                 files.Focus()
                 files.EndUpdate()
                 files.Text = files.Items.Count.ToString
-                sourceFilesController.Enabled = False
             Else
 
             End If
         Catch ex As Exception
+            files.EndUpdate()
             MsgBox("Error. An exception ocurred and the current Yookoo Player process could not be completed. Please note the following and contact CyraTor." & vbNewLine & vbNewLine & ex.Message)
         End Try
     End Sub

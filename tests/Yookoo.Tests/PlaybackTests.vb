@@ -48,6 +48,43 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
+    Public Sub LibraryReportsLongPathsAndMissingFoldersOnce()
+        Ui.Run(Sub()
+                   Dim settings = Ui.Settings()
+                   Dim folder = Ui.Scratch()
+                   Ui.Wav(Path.Combine(folder, "LOUD.WAV"), 1)
+                   File.WriteAllText(Path.Combine(folder, "near.avi"), "")
+                   Dim deep = Path.Combine(folder, New String("d"c, 100), New String("e"c, 100), New String("f"c, 100))
+                   Directory.CreateDirectory(deep)
+                   File.WriteAllText(Path.Combine(deep, "far.wav"), "")
+                   File.WriteAllText(Path.Combine(deep, "far.avi"), "")
+                   settings.musicLocation = folder
+                   settings.videoLocation = folder
+                   settings.imageLocation = Path.Combine(folder, "missing")
+                   Ui.StartPlayer()
+                   Dim library = Alsazo.My.MyProject.Forms.y_library
+                   library.Show()
+
+                   For Each source In {({0, "LOUD.WAV"}), ({1, "near.avi"})}
+                       Ui.Messages.Clear()
+                       library.sourceList.SelectedIndex = source(0)
+                       Assert.True(Ui.WaitFor(Function() Not library.sourceFilesController.Enabled))
+                       Ui.Pause(0.5)
+                       Assert.Equal({CStr(source(1))}, library.files.Items.Cast(Of ListViewItem)().Select(Function(item) item.Text))
+                       Assert.Single(Ui.Messages)
+                       Assert.StartsWith("Error. Yookoo can not get files with a path longer than 260 characters.", Ui.Messages(0))
+                   Next
+
+                   Ui.Messages.Clear()
+                   library.sourceList.SelectedIndex = 2
+                   Assert.True(Ui.WaitFor(Function() Not library.sourceFilesController.Enabled))
+                   Ui.Pause(0.5)
+                   Assert.Single(Ui.Messages)
+                   Assert.StartsWith("Error. An exception ocurred", Ui.Messages(0))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RatingShowsTheRatingTag()
         Ui.Run(Sub()
                    Ui.Settings()
