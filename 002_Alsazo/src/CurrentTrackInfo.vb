@@ -28,50 +28,58 @@ Public Class CurrentTrackInfo
         Dim ALBUMNAME As String = albumName1.Text
         Dim ARTISTNAME As String = artistName1.Text
 
-        'Search Zune's music query service (Fast Artist Indexing) for the album
-        Dim albumSearchUriBuilder As New UriBuilder(queryDomainString + "Search.aspx")
-        ' The artist is appended after a space only when not empty, e.g. "Abbey Road" and "The
-        ' Beatles" give "Abbey Road The Beatles".
-        albumSearchUriBuilder.Query = String.Format("SearchString={0}{1}&locale={2}&maxNumberOfResults={3}&resultTypeString={4}&countOnly={5}", _
-            ALBUMNAME, IIf(ARTISTNAME <> String.Empty, " " & ARTISTNAME, String.Empty), CultureInfo.CurrentCulture.LCID, "100", "album", "false")
-        Dim albumSearchRequest As System.Net.WebRequest = WebRequest.Create(albumSearchUriBuilder.Uri)
-        albumSearchRequest.Proxy = WebRequest.GetSystemWebProxy
+        Try
+            'Search Zune's music query service (Fast Artist Indexing) for the album
+            Dim albumSearchUriBuilder As New UriBuilder(queryDomainString + "Search.aspx")
+            ' The artist is appended after a space only when not empty, e.g. "Abbey Road" and "The
+            ' Beatles" give "Abbey Road The Beatles". Both are escaped, so an '&' or '=' in a tag
+            ' stays in the search term.
+            albumSearchUriBuilder.Query = String.Format("SearchString={0}{1}&locale={2}&maxNumberOfResults={3}&resultTypeString={4}&countOnly={5}", _
+                Uri.EscapeDataString(ALBUMNAME), IIf(ARTISTNAME <> String.Empty, Uri.EscapeDataString(" " & ARTISTNAME), String.Empty), CultureInfo.CurrentCulture.LCID, "100", "album", "false")
+            Dim albumSearchRequest As System.Net.WebRequest = WebRequest.Create(albumSearchUriBuilder.Uri)
+            albumSearchRequest.Proxy = WebRequest.GetSystemWebProxy
 
-        ' Search XML for album results and retrieve the id
-        Dim albumSearchNav As XPath.XPathNavigator
-        ' GetResponse blocks, so the form appears only after the search, details and image
-        ' requests all finish.
-        albumSearchNav = New System.Xml.XPath.XPathDocument(albumSearchRequest.GetResponse().GetResponseStream()).CreateNavigator()
-        ' The match needs both performer and title to equal the tags exactly, so any difference in
-        ' spelling or case leads to the Else branch.
-        albumSearchNav = albumSearchNav.SelectSingleNode(String.Format("//Result[albumPerformer='{0}' and albumFullTitle='{1}']/id_album", ARTISTNAME, ALBUMNAME))
+            ' Search XML for album results and retrieve the id
+            Dim albumSearchNav As XPath.XPathNavigator
+            ' GetResponse blocks, so the form appears only after the search, details and image
+            ' requests all finish.
+            albumSearchNav = New System.Xml.XPath.XPathDocument(albumSearchRequest.GetResponse().GetResponseStream()).CreateNavigator()
+            ' The match needs both performer and title to equal the tags exactly, so any difference in
+            ' spelling or case leads to the Else branch. Each tag is given as concat() of its pieces
+            ' between apostrophes and quoted apostrophes, so "Rock 'n' Roll" is matched as it is.
+            albumSearchNav = albumSearchNav.SelectSingleNode(String.Format("//Result[albumPerformer=concat('{0}','') and albumFullTitle=concat('{1}','')]/id_album", ARTISTNAME.Replace("'", "',""'"",'"), ALBUMNAME.Replace("'", "',""'"",'")))
 
-        If Not albumSearchNav Is Nothing Then
-            'Use the Zune music query service (Fast Artist Indexing) to get the URL of the album's artwork.  Give it the album id we got 
-            'from the search result.
-            Dim albumArtUriBuilder As New UriBuilder(queryDomainString + "GetAlbumDetailsFromAlbumId.aspx")
-            albumArtUriBuilder.Query = String.Format("albumId={0}&locale={1}&volume={2}", albumSearchNav.Value, CultureInfo.CurrentCulture.LCID, "1")
-            Dim albumArtRequest As System.Net.WebRequest = WebRequest.Create(albumArtUriBuilder.Uri)
-            albumArtRequest.Proxy = WebRequest.GetSystemWebProxy
+            If Not albumSearchNav Is Nothing Then
+                'Use the Zune music query service (Fast Artist Indexing) to get the URL of the album's artwork.  Give it the album id we got 
+                'from the search result.
+                Dim albumArtUriBuilder As New UriBuilder(queryDomainString + "GetAlbumDetailsFromAlbumId.aspx")
+                albumArtUriBuilder.Query = String.Format("albumId={0}&locale={1}&volume={2}", albumSearchNav.Value, CultureInfo.CurrentCulture.LCID, "1")
+                Dim albumArtRequest As System.Net.WebRequest = WebRequest.Create(albumArtUriBuilder.Uri)
+                albumArtRequest.Proxy = WebRequest.GetSystemWebProxy
 
-            'Search XML for album image URLs
-            Dim albumArtNav As XPath.XPathNavigator
-            albumArtNav = New System.Xml.XPath.XPathDocument(albumArtRequest.GetResponse().GetResponseStream()).CreateNavigator()
+                'Search XML for album image URLs
+                Dim albumArtNav As XPath.XPathNavigator
+                albumArtNav = New System.Xml.XPath.XPathDocument(albumArtRequest.GetResponse().GetResponseStream()).CreateNavigator()
 
-            Dim largeCoverImageURL As String = albumArtNav.SelectSingleNode("//LargeCoverArtURL").Value
-            Dim smallCoverImageURL As String = albumArtNav.SelectSingleNode("//SmallCoverArtURL").Value
+                Dim largeCoverImageURL As String = albumArtNav.SelectSingleNode("//LargeCoverArtURL").Value
+                Dim smallCoverImageURL As String = albumArtNav.SelectSingleNode("//SmallCoverArtURL").Value
 
-            'Sets the image request with the artwork URL we found above
-            Dim imageRequest As System.Net.WebRequest = WebRequest.Create(albumArtDomainString + largeCoverImageURL)
-            imageRequest.Proxy = WebRequest.GetSystemWebProxy
+                'Sets the image request with the artwork URL we found above
+                Dim imageRequest As System.Net.WebRequest = WebRequest.Create(albumArtDomainString + largeCoverImageURL)
+                imageRequest.Proxy = WebRequest.GetSystemWebProxy
 
-            'Shows the downloaded image in the album art box
-            albumart.SizeMode = PictureBoxSizeMode.StretchImage
-            ' StretchImage makes the cover fill the 110x110 box whatever its size.
-            albumart.Image = Image.FromStream(imageRequest.GetResponse().GetResponseStream())
-        Else
+                'Shows the downloaded image in the album art box
+                albumart.SizeMode = PictureBoxSizeMode.StretchImage
+                ' StretchImage makes the cover fill the 110x110 box whatever its size.
+                albumart.Image = Image.FromStream(imageRequest.GetResponse().GetResponseStream())
+            Else
+                MessageBox.Show("Album artwork could not be downloaded from 'http://artwork.example/Yookoo/CHDownloadArtworkAPI' for this album. Please try again later.")
+            End If
+        Catch ex As Exception
+            ' A failed request, or a reply without the expected element, ends the same way as no
+            ' match.
             MessageBox.Show("Album artwork could not be downloaded from 'http://artwork.example/Yookoo/CHDownloadArtworkAPI' for this album. Please try again later.")
-        End If
+        End Try
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.Close()

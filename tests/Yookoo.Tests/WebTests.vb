@@ -43,6 +43,27 @@ Public Class WebTests
                    Ui.Click(player.GetArtworkToolStripMenuItem)
                    Assert.Single(Ui.Messages)
                    Assert.StartsWith("Album artwork could not be downloaded", Ui.Messages(0))
+                   Alsazo.My.MyProject.Forms.CurrentTrackInfo.Close()
+
+                   ' An apostrophe and an ampersand in the tags find the album too.
+                   Ui.Messages.Clear()
+                   Ui.OpenFile(player, Ui.Wav(Path.Combine(folder, "rock.wav"), 1, "IART", "The Testers", "IPRD", "Rock 'n' Roll & Blues"))
+                   Ui.Click(player.GetInfoToolStripMenuItem)
+                   Assert.NotNull(Alsazo.My.MyProject.Forms.CurrentTrackInfo.albumart.Image)
+                   Assert.Empty(Ui.Messages)
+                   Alsazo.My.MyProject.Forms.CurrentTrackInfo.Close()
+
+                   ' With the catalogue out of reach the window still opens and says so.
+                   Dim proxy = Environment.GetEnvironmentVariable("http_proxy")
+                   Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:9")
+                   Try
+                       Ui.Click(player.GetInfoToolStripMenuItem)
+                   Finally
+                       Environment.SetEnvironmentVariable("http_proxy", proxy)
+                   End Try
+                   Assert.True(Alsazo.My.MyProject.Forms.CurrentTrackInfo.Visible)
+                   Assert.Single(Ui.Messages)
+                   Assert.StartsWith("Album artwork could not be downloaded", Ui.Messages(0))
                End Sub)
     End Sub
 
