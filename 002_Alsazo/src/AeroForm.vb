@@ -11,6 +11,10 @@ Public Class AeroForm
     ''' glass has replaced it.
     ''' </summary>
     Private RealBackGroundImage As Image
+    ''' <summary>
+    ''' The form's own background colour, which glass replaces with black.
+    ''' </summary>
+    Private RealBackColor As Color
     <Category("Aero")> _
     <Description("Is Automatical change AeroBackgound to True when Aero is Enable?")> _
     <DefaultValue(True)> _
@@ -18,13 +22,14 @@ Public Class AeroForm
     Private IsGlassEnabled As Boolean
 
     ''' <summary>
-    ''' Restores the image saved at Load, which may be Nothing.
+    ''' Restores the image saved at Load, which may be Nothing, and the colour saved with it.
     ''' </summary>
     Private Sub FrmHyperGrahic_AeroEffectDisabled(sender As Object, e As System.EventArgs) Handles Me.AeroEffectDisabled
         If Me.DesignMode = True Then Exit Sub
 
         If AutoAeroChange = True Then
             Me.BackgroundImage = RealBackGroundImage
+            Me.BackColor = RealBackColor
         End If
     End Sub
 
@@ -152,9 +157,8 @@ Public Class AeroForm
     End Sub
 
     ''' <summary>
-    ''' Events fire only on a change of state. IsGlassEnabled starts False, so the first message
-    ''' that arrives while composition is on raises AeroEffectEnabled even if it was already on at
-    ''' load.
+    ''' Events fire only on a change of state. IsGlassEnabled is set at Load to the state the glass
+    ''' was set up for, so composition turning off after Load raises AeroEffectDisabled.
     ''' </summary>
     Private Sub WindowListener_MessageArrived(ByVal sender As Object, ByVal e As EventArgs) Handles WindowListener.MessageArrived
         Dim IsEnabled As Boolean = AeroEnabled
@@ -224,10 +228,11 @@ Public Class AeroForm
         rcPaint.Bottom = bounds.Bottom - bounds.Top + 30
         ' ToHfont creates a GDI font that this method owns and deletes later.
         Dim hFont As IntPtr = fnt.ToHfont()
+        Dim pbuffer As IntPtr = IntPtr.Zero
 
         Try
-            ' This constructor throws when visual styles are unavailable; the Catch then ends the
-            ' method with nothing drawn.
+            ' This constructor throws when visual styles are unavailable; nothing is then drawn,
+            ' and Finally still releases the HDC and deletes the objects.
             Dim renderer As New VisualStyleRenderer(VisualStyleElement.Window.Caption.Active)
 
             ' get bitmap compatible with the screen DC
@@ -241,7 +246,7 @@ Public Class AeroForm
             ' section.
             bi.bmiHeader.biBitCount = 32
 
-            Dim pbuffer As IntPtr = AeroAPIs.CreateDIBSection(hDC, bi, 0, 0, IntPtr.Zero, 0)
+            pbuffer = AeroAPIs.CreateDIBSection(hDC, bi, 0, 0, IntPtr.Zero, 0)
 
             ' select bitmap into the DC
             hOldBmp = AeroAPIs.SelectObject(hPaintDC, pbuffer)
@@ -263,7 +268,9 @@ Public Class AeroForm
 
             ' use BitBlt
             AeroAPIs.BitBlt(hDC, rcPaint2.Left, rcPaint2.Top, rcPaint2.Right - rcPaint2.Left, rcPaint2.Bottom - rcPaint2.Top, hPaintDC, 0, 0, AeroAPIs.SRCCOPY)
+        Catch ex As Exception
 
+        Finally
             ' Put the original objects back before deleting the DC, the font and the bitmap, so
             ' none of them is still selected when it is deleted.
             AeroAPIs.SelectObject(hPaintDC, hOldFont)
@@ -276,8 +283,6 @@ Public Class AeroForm
 
             ' The Graphics object must not be used for drawing until its HDC is released here.
             Graphics.ReleaseHdc(hDC)
-        Catch ex As Exception
-
         End Try
     End Sub
 
@@ -292,10 +297,15 @@ Public Class AeroForm
 
     ''' <summary>
     ''' Listed labels are hidden and their text is drawn directly on the form with a glow on every
-    ''' paint.
+    ''' paint. Once composition is off, they show again.
     ''' </summary>
     Private Sub Parent_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        If AeroEnabled = False Then Exit Sub
+        If AeroEnabled = False Then
+            For Each lbl As Label In Labels
+                lbl.Visible = True
+            Next
+            Exit Sub
+        End If
         For Each lbl As Label In Labels
             lbl.Visible = False
             DrawTextGlow(e.Graphics, lbl.Text, lbl.Font, lbl.Bounds, lbl.ForeColor, Me.TextDrawAlign)
@@ -306,7 +316,9 @@ Public Class AeroForm
         ' Capture the background image before ResetAeroGlass sets it to Nothing; the
         ' AeroEffectDisabled handler later restores this copy.
         RealBackGroundImage = Me.BackgroundImage
+        RealBackColor = Me.BackColor
         ResetAeroGlass()
+        IsGlassEnabled = AeroEnabled
         If Me.AutoShowLabels = True Then
             ' Only direct children of the form are scanned; labels inside containers are not
             ' added.
@@ -344,8 +356,8 @@ Public Class AeroForm
             mainform.tit.Ctlcontrols.play()
         End If
 
-        ' The pause image is shown only when the state read right after the call is Playing; every
-        ' other state shows the play image.
+        ' The play image is shown for Paused, Stopped and Ready; Playing, and a transitional state
+        ' read right after play() while playback starts, show the pause image.
         If mainform.tit.playState = WMPLib.WMPPlayState.wmppsPlaying Then
             playpause.BackgroundImage = My.Resources._1351883728_media_pause
         ElseIf mainform.tit.playState = WMPLib.WMPPlayState.wmppsPaused Then
@@ -355,7 +367,7 @@ Public Class AeroForm
         ElseIf mainform.tit.playState = WMPLib.WMPPlayState.wmppsReady Then
             playpause.BackgroundImage = My.Resources._1351883752_media_play
         Else
-            playpause.BackgroundImage = My.Resources._1351883752_media_play
+            playpause.BackgroundImage = My.Resources._1351883728_media_pause
         End If
     End Sub
 
