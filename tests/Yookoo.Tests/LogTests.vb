@@ -1,7 +1,7 @@
 Imports PrilaVia
 
 ''' <summary>
-''' The log writer of 001_PrilaVia, in the tests' scratch folder: its path is a plain name here.
+''' The log writer of PrilaVia, in the tests' scratch folder: its path is a plain name here.
 ''' </summary>
 Public Class LogTests
     Private Const LogFolder As String = "C:\QualavoLogs"
