@@ -24,7 +24,7 @@ Public Class AeroForm
     ''' <summary>
     ''' Restores the image saved at Load, which may be Nothing, and the colour saved with it.
     ''' </summary>
-    Private Sub FrmHyperGrahic_AeroEffectDisabled(sender As Object, e As System.EventArgs) Handles Me.AeroEffectDisabled
+    Private Sub AeroForm_AeroEffectDisabled(sender As Object, e As System.EventArgs) Handles Me.AeroEffectDisabled
         If Me.DesignMode = True Then Exit Sub
 
         If AutoAeroChange = True Then
@@ -36,7 +36,7 @@ Public Class AeroForm
     ''' <summary>
     ''' Does nothing while AutoAeroChange is False, leaving any background image in place.
     ''' </summary>
-    Private Sub FrmHyperGrahic_AeroEffectEnabled(sender As Object, e As System.EventArgs) Handles Me.AeroEffectEnabled
+    Private Sub AeroForm_AeroEffectEnabled(sender As Object, e As System.EventArgs) Handles Me.AeroEffectEnabled
         If Me.DesignMode = True Then Exit Sub
 
         If AutoAeroChange = True Then
@@ -299,7 +299,7 @@ Public Class AeroForm
     ''' Listed labels are hidden and their text is drawn directly on the form with a glow on every
     ''' paint. Once composition is off, they show again.
     ''' </summary>
-    Private Sub Parent_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub AeroForm_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         If AeroEnabled = False Then
             For Each lbl As Label In Labels
                 lbl.Visible = True
@@ -345,7 +345,7 @@ Public Class AeroForm
     ''' <summary>
     ''' Any state other than Playing, including transitional ones, calls play.
     ''' </summary>
-    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles playpause.Click
+    Private Sub playpause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles playpause.Click
         If mainform.tit.playState = WMPLib.WMPPlayState.wmppsPlaying Then
             mainform.tit.Ctlcontrols.pause()
         ElseIf mainform.tit.playState = WMPLib.WMPPlayState.wmppsPaused Then
@@ -379,7 +379,7 @@ Public Class AeroForm
         mainform.tit.Ctlcontrols.fastForward()
     End Sub
 
-    Private Sub ButtonX1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
+    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         t_playlist.Show()
     End Sub
 

@@ -15,7 +15,7 @@ Public Class CurrentTrackInfo
     Private Const queryDomainString As String = "http://fai.music.metaservices.microsoft.com/ZuneAPI/"
     Private Const albumArtDomainString As String = "http://images.metaservices.microsoft.com/cover/"
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CurrentTrackInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         trackName.Text = mainform.tit.currentMedia.name
         duration.Text = mainform.tit.currentMedia.durationString
         albumName1.Text = mainform.tit.currentMedia.getItemInfo("Album")
@@ -85,7 +85,7 @@ Public Class CurrentTrackInfo
         Me.Close()
     End Sub
 
-    Private Sub CircularProgress1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles progessWheel.ValueChanged
+    Private Sub progessWheel_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles progessWheel.ValueChanged
     End Sub
     Private Sub progresstimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles progresstimer.Tick
         ' Each tick adds 10, so starting from 0 the wheel hides after 10 ticks; the check needs

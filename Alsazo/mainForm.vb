@@ -12,7 +12,7 @@ Public Class mainform
 
     Dim LogManager As New LogSystem()
 
-    Private Sub Form1_Load(ByVal sender As System.Object, _
+    Private Sub mainform_Load(ByVal sender As System.Object, _
             ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Hide()
