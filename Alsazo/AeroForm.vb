@@ -185,8 +185,7 @@ Public Class AeroForm
         marg.Right = -1
         marg.Top = -1
         marg.Bottom = -1
-        Dim hwnd = CType(Me.Handle(), System.IntPtr)
-        Dim result = AeroAPIs.DwmExtendFrameIntoClientArea(hwnd, marg)
+        AeroAPIs.DwmExtendFrameIntoClientArea(Me.Handle, marg)
         ' Under composition, black client pixels show as glass.
         Me.BackColor = Color.Black
     End Sub
@@ -207,8 +206,7 @@ Public Class AeroForm
         marg.Bottom = X.Bottom - Y.Bottom + InValue
 
 
-        Dim hwnd = CType(Me.Handle(), System.IntPtr)
-        Dim result = AeroAPIs.DwmExtendFrameIntoClientArea(hwnd, marg)
+        AeroAPIs.DwmExtendFrameIntoClientArea(Me.Handle, marg)
 
         Me.BackColor = Color.Black
     End Sub

@@ -76,7 +76,7 @@ Public Class mainform
                 Me.OpenToolStripMenuItem.Enabled = False
                 Me.playlistShow.Enabled = False
                 Me.OpenPlaylistToolStripMenuItem.Enabled = False
-                Me.volbar.Maximum = CInt("50")
+                Me.volbar.Maximum = 50
             Else
 
             End If
@@ -399,7 +399,7 @@ Public Class mainform
     End Sub
 
     Private Sub Volume50ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Volume50ToolStripMenuItem.Click
-        Me.volbar.Value = CInt("50")
+        Me.volbar.Value = 50
     End Sub
 
     Private Sub VolumeUpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolumeUpToolStripMenuItem.Click
@@ -719,7 +719,7 @@ Public Class mainform
     End Sub
 
     Private Sub RatingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RatingToolStripMenuItem.Click
-        MsgBox("This track is rated as: " + Me.tit.currentMedia.getItemInfo("WM/ProviderRating".ToString) + ".", MsgBoxStyle.Information, "Yookoo")
+        MsgBox("This track is rated as: " + Me.tit.currentMedia.getItemInfo("WM/ProviderRating") + ".", MsgBoxStyle.Information, "Yookoo")
     End Sub
 
     Private Sub OpenPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenPlaylistToolStripMenuItem.Click
@@ -742,10 +742,7 @@ Public Class mainform
             ' Split on ';' keeps empty pieces, so "a.mp3;b.mp3;" gives three elements: "a.mp3",
             ' "b.mp3" and "".
             Dim ypf = text.Split(";"c)
-            ' Count - Val(1) is a Double that is stored as text and turned back by CInt below; for
-            ' three elements this is "2", so the loop covers indices 0 to 2.
-            Dim MaximumActivity As String = ypf.Count - Val(1)
-            For i As Integer = 0 To CInt(MaximumActivity)
+            For i As Integer = 0 To ypf.Count - 1
                 t_playlist.playlist_1.Items.Add(ypf(i))
             Next
             ' Remove takes out only the first "" entry, which is the trailing piece in the example

@@ -36,7 +36,7 @@ Public Class y_library
             aFileInfo = New System.IO.FileInfo(s)
             If (aFileInfo.Attributes And (FileAttributes.System Or FileAttributes.Hidden)) = 0 Then
                 row(0) = aFileInfo.Name
-                row(1) = Format(aFileInfo.Directory.ToString, "")
+                row(1) = aFileInfo.Directory.ToString
                 files.Items.Add(New ListViewItem(row))
             End If
         Next
@@ -130,7 +130,7 @@ Public Class y_library
                             ' playbutton_Click and Button2_Click rebuild the full path from this
                             ' order.
                             row(0) = aFileInfo.Name
-                            row(1) = Format(aFileInfo.Directory.ToString, "")
+                            row(1) = aFileInfo.Directory.ToString
                             files.Items.Add(New ListViewItem(row))
                         End If
                     End If
@@ -161,7 +161,7 @@ Public Class y_library
                     aFileInfo = New System.IO.FileInfo(s)
                     If (aFileInfo.Attributes And (FileAttributes.System Or FileAttributes.Hidden)) = 0 Then
                         row(0) = aFileInfo.Name
-                        row(1) = Format(aFileInfo.Directory.ToString, "")
+                        row(1) = aFileInfo.Directory.ToString
                         files.Items.Add(New ListViewItem(row))
                     End If
                 Next
@@ -190,7 +190,7 @@ Public Class y_library
                         aFileInfo = New System.IO.FileInfo(s)
                         If (aFileInfo.Attributes And (FileAttributes.System Or FileAttributes.Hidden)) = 0 Then
                             row(0) = aFileInfo.Name
-                            row(1) = Format(aFileInfo.Directory.ToString, "")
+                            row(1) = aFileInfo.Directory.ToString
                             files.Items.Add(New ListViewItem(row))
                         End If
                     End If

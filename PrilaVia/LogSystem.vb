@@ -4,7 +4,6 @@ Public Class LogSystem
 
     Public Sub LogClient(ByRef InLogLevel As Integer, ByRef Message As String)
 
-        Dim PathS As String = My.Application.Info.DirectoryPath
         Dim LogLevel1 As String
         Dim InternalLogSeverityLevel As LogSeverityLevel
 
