@@ -254,9 +254,8 @@ Public Class AeroForm
             Dim dttOpts As New AeroAPIs.S_DTTOPTS()
 
             dttOpts.dwSize = Marshal.SizeOf(dttOpts)
-            ' Same as DTT_GLOWSIZE Or DTT_COMPOSITED Or DTT_TEXTCOLOR. Without DTT_GLOWSIZE the
-            ' iGlowSize value is ignored.
-            dttOpts.dwFlags = 2048 Or 8192 Or 1
+            ' Without DTT_GLOWSIZE the iGlowSize value is ignored.
+            dttOpts.dwFlags = AeroAPIs.DTT_GLOWSIZE Or AeroAPIs.DTT_COMPOSITED Or AeroAPIs.DTT_TEXTCOLOR
             dttOpts.crText = ColorTranslator.ToWin32(Clr)
             ' The padding stays at 15 px whatever GlowValue is, so a larger glow is cut off at the
             ' bitmap edges.

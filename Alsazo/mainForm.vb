@@ -71,7 +71,7 @@ Public Class mainform
             ' the window, while "00:00" sorts before "00:01" and falls outside it.
             If currentTime >= startTime And currentTime <= endTime Then
                 MsgBox("Due to time incursions in place on this computer, music and video playback has been disabled and the maximum volume has been limited to 50. Playback will return to normal at 7AM.", MsgBoxStyle.Information, "Yookoo")
-                LogManager.LogClient(2, "Yookoo parental controls in-place. Time restrictions applied. A user attempted to use Yookoo Player in restricted hours.")
+                LogManager.LogClient(LogSystem.LogSeverityLevel.Info, "Yookoo parental controls in-place. Time restrictions applied. A user attempted to use Yookoo Player in restricted hours.")
 
                 Me.OpenToolStripMenuItem.Enabled = False
                 Me.playlistShow.Enabled = False
@@ -106,10 +106,10 @@ Public Class mainform
                 ' Only an exact match counts as current. Any other reply, including one with a
                 ' trailing newline, is offered as an update.
                 If remoteVersion = "6.1.0" Then
-                    LogManager.LogClient(3, "Update checker ran. No update was found.")
+                    LogManager.LogClient(LogSystem.LogSeverityLevel.Notice, "Update checker ran. No update was found.")
                 Else
                     Dim updateIntegerResponse As Integer = MsgBox("A new update, " + remoteVersion + ", is available. Would you like to download it?", MsgBoxStyle.YesNo, "Yookoo")
-                    LogManager.LogClient(2, "Update checker ran. An update was found.")
+                    LogManager.LogClient(LogSystem.LogSeverityLevel.Info, "Update checker ran. An update was found.")
                     If updateIntegerResponse = vbYes Then
                         System.Diagnostics.Process.Start("http://www.cyrator.com/software/yookoo.html#download")
                     Else
@@ -119,7 +119,7 @@ Public Class mainform
 
             Catch ex As Exception
                 MsgBox("There was a problem connecting to the update-checking server. The server may be down, or you may not be connected to the Internet.", MsgBoxStyle.Exclamation, "Yookoo")
-                LogManager.LogClient(4, "Connection error. User notified.")
+                LogManager.LogClient(LogSystem.LogSeverityLevel.Warning, "Connection error. User notified.")
             End Try
         Else
             'update status check disabled
@@ -153,18 +153,18 @@ Public Class mainform
                 tit_media_dur.Enabled = True
                 namecontroller.Enabled = True
                 tit.Ctlcontrols.play()
-                LogManager.LogClient(2, "PLAY_FROM_OPEN did begin playing file. Trace: 'ypFramework.fileGatherer[1]'")
+                LogManager.LogClient(LogSystem.LogSeverityLevel.Info, "PLAY_FROM_OPEN did begin playing file. Trace: 'ypFramework.fileGatherer[1]'")
             Else
             End If
         Catch ex As Exception
             MsgBox("Play Error 1. Unable to get files.", MsgBoxStyle.Critical, "Yookoo")
-            LogManager.LogClient(7, "Critical Error. PLAY_FROM_OPEN was unable to return files. Trace: 'ypFramework.fileGatherer[NULL]'")
+            LogManager.LogClient(LogSystem.LogSeverityLevel.CriticalError, "Critical Error. PLAY_FROM_OPEN was unable to return files. Trace: 'ypFramework.fileGatherer[NULL]'")
         End Try
 
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
-        LogManager.LogClient(3, "Application is terminating.")
+        LogManager.LogClient(LogSystem.LogSeverityLevel.Notice, "Application is terminating.")
         End
     End Sub
 
@@ -185,7 +185,7 @@ Public Class mainform
         Try
             lblDuration.Text = Me.tit.currentMedia.durationString
         Catch ex As Exception
-            LogManager.LogClient(6, "TitanFramework: TIT_MEDIA_DUR failed whilst in tick.")
+            LogManager.LogClient(LogSystem.LogSeverityLevel.NonCrashError, "TitanFramework: TIT_MEDIA_DUR failed whilst in tick.")
         End Try
 
     End Sub
@@ -243,7 +243,7 @@ Public Class mainform
 
         Catch ex As Exception
             MsgBox("Play Error 9. Unable to compute media integers.", MsgBoxStyle.Critical, "Yookoo")
-            LogManager.LogClient(7, "Division failure. Close application and restart.")
+            LogManager.LogClient(LogSystem.LogSeverityLevel.CriticalError, "Division failure. Close application and restart.")
         End Try
 
     End Sub
@@ -293,7 +293,7 @@ Public Class mainform
             End If
         Catch ex As Exception
             MsgBox("Play Error 10. Unable to play media.", MsgBoxStyle.Critical, "Yookoo")
-            LogManager.LogClient(7, "Play error. PLAY_SONG encountered an error on line 258.")
+            LogManager.LogClient(LogSystem.LogSeverityLevel.CriticalError, "Play error. PLAY_SONG encountered an error on line 258.")
         End Try
 
     End Sub
@@ -307,7 +307,7 @@ Public Class mainform
             My.Settings.Save()
 
         Catch ex As Exception
-            LogManager.LogClient(5, "Volume error.")
+            LogManager.LogClient(LogSystem.LogSeverityLevel.Alert, "Volume error.")
         End Try
 
     End Sub
@@ -455,7 +455,7 @@ Public Class mainform
             End If
         Catch ex As Exception
             MsgBox("Play Error 5. Unable to set replay integer to 2.", MsgBoxStyle.Critical, "Yookoo")
-            LogManager.LogClient(7, "Replay count could not be changed.")
+            LogManager.LogClient(LogSystem.LogSeverityLevel.CriticalError, "Replay count could not be changed.")
 
         End Try
     End Sub
@@ -517,7 +517,7 @@ Public Class mainform
             Dim errorItem As WMPLib.IWMPErrorItem
             errorItem = CType(sender, AxWindowsMediaPlayer).Error.Item(0)
             If errorItem.errorCode = -1072885353 Then
-                LogManager.LogClient(8, "TitanFramework: PANIC! An error occured within the framework. Application temporarily suspended.")
+                LogManager.LogClient(LogSystem.LogSeverityLevel.CrashError, "TitanFramework: PANIC! An error occured within the framework. Application temporarily suspended.")
             End If
         End If
 
