@@ -389,7 +389,7 @@ Public Class AeroForm
         Public Event MessageArrived(ByVal sender As Object, ByVal e As EventArgs)
         Public Event ColorChanged()
 
-        Private Const WM_SYSCOLORCHANGE As Integer = &H31E
+        Private Const WM_DWMCOMPOSITIONCHANGED As Integer = &H31E
         Private Const WM_DWMNCRENDERINGCHANGED As Integer = &H31F
         Private Const WM_DWMCOLORIZATIONCOLORCHANGED As Integer = &H320
 
@@ -406,7 +406,7 @@ Public Class AeroForm
         End Sub
 
         Protected Overrides Sub WndProc(ByRef m As Message)
-            If m.Msg = WM_SYSCOLORCHANGE Or _
+            If m.Msg = WM_DWMCOMPOSITIONCHANGED Or _
                 m.Msg = WM_DWMNCRENDERINGCHANGED Then
                 RaiseEvent MessageArrived(Me, New EventArgs())
             End If
@@ -521,10 +521,6 @@ Public Class AeroForm
             Dim Bottom As Integer
         End Structure
 
-        ''' <summary>
-        ''' WM_SYSCOLORCHANGE here is AeroAPIs.WM_SYSCOLORCHANGE, which has a different value from
-        ''' the constant of the same name in the outer HookWindow.
-        ''' </summary>
         Public Class HookWindow
             Inherits NativeWindow
             Public Event MessageArrived(ByVal sender As Object, ByVal e As EventArgs)
