@@ -42,8 +42,10 @@ Public Class CurrentTrackInfo
             ' Search XML for album results and retrieve the id
             Dim albumSearchNav As XPath.XPathNavigator
             ' GetResponse blocks, so the form appears only after the search, details and image
-            ' requests all finish.
-            albumSearchNav = New System.Xml.XPath.XPathDocument(albumSearchRequest.GetResponse().GetResponseStream()).CreateNavigator()
+            ' requests all finish. Each response is closed once read, as it holds its connection.
+            Using albumSearchResponse As WebResponse = albumSearchRequest.GetResponse()
+                albumSearchNav = New System.Xml.XPath.XPathDocument(albumSearchResponse.GetResponseStream()).CreateNavigator()
+            End Using
             ' The match needs both performer and title to equal the tags exactly, so any difference in
             ' spelling or case leads to the Else branch. Each tag is given as concat() of its pieces
             ' between apostrophes and quoted apostrophes, so "Rock 'n' Roll" is matched as it is.
@@ -59,7 +61,9 @@ Public Class CurrentTrackInfo
 
                 'Search XML for album image URLs
                 Dim albumArtNav As XPath.XPathNavigator
-                albumArtNav = New System.Xml.XPath.XPathDocument(albumArtRequest.GetResponse().GetResponseStream()).CreateNavigator()
+                Using albumArtResponse As WebResponse = albumArtRequest.GetResponse()
+                    albumArtNav = New System.Xml.XPath.XPathDocument(albumArtResponse.GetResponseStream()).CreateNavigator()
+                End Using
 
                 Dim largeCoverImageURL As String = albumArtNav.SelectSingleNode("//LargeCoverArtURL").Value
                 Dim smallCoverImageURL As String = albumArtNav.SelectSingleNode("//SmallCoverArtURL").Value
@@ -70,8 +74,11 @@ Public Class CurrentTrackInfo
 
                 'Shows the downloaded image in the album art box
                 albumart.SizeMode = PictureBoxSizeMode.StretchImage
-                ' StretchImage makes the cover fill the 110x110 box whatever its size.
-                albumart.Image = Image.FromStream(imageRequest.GetResponse().GetResponseStream())
+                ' StretchImage makes the cover fill the 110x110 box whatever its size. The cover is a
+                ' copy, as an image read from a stream needs that stream, which closes with its response.
+                Using imageResponse As WebResponse = imageRequest.GetResponse()
+                    albumart.Image = New Bitmap(Image.FromStream(imageResponse.GetResponseStream()))
+                End Using
             Else
                 MessageBox.Show("Album artwork could not be downloaded from 'http://artwork.example/Yookoo/CHDownloadArtworkAPI' for this album. Please try again later.")
             End If

@@ -53,6 +53,13 @@ Public Class WebTests
                    Assert.Empty(Ui.Messages)
                    Alsazo.My.MyProject.Forms.CurrentTrackInfo.Close()
 
+                   ' A third cover in the session still comes at once: no earlier reply holds a connection.
+                   Ui.OpenFile(player, Path.Combine(folder, "opening.wav"))
+                   Ui.Click(player.GetInfoToolStripMenuItem)
+                   Assert.NotNull(Alsazo.My.MyProject.Forms.CurrentTrackInfo.albumart.Image)
+                   Assert.Empty(Ui.Messages)
+                   Alsazo.My.MyProject.Forms.CurrentTrackInfo.Close()
+
                    ' With the catalogue out of reach the window still opens and says so.
                    Dim proxy = Environment.GetEnvironmentVariable("http_proxy")
                    Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:9")
